@@ -57,7 +57,6 @@ Public Class Form1Tests
             Dim target As String = Path.Combine(root, name)
             Directory.CreateDirectory(Path.GetDirectoryName(target))
             Using photo As New Bitmap(8, 6)
-                Graphics.FromImage(photo).Clear(Color.Orange)
                 photo.Save(target)
             End Using
         Next
