@@ -69,7 +69,9 @@ Public Class Form1
             ' directly.
             If totalpics > 0 Then
                 i = TrackBar1.Value
+                ImageTemp = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(Filenames(i))
+                If IsNothing(ImageTemp) = False Then ImageTemp.Dispose()
                 TextBox4.Text = Filenames(i)
                 TextBox2.Text = i.ToString
             End If
@@ -84,7 +86,9 @@ Public Class Form1
             ' Stops at 1 because Filenames(0) is never filled.
             If i > 1 Then
                 i = i - 1
+                ImageTemp = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(Filenames(i))
+                If IsNothing(ImageTemp) = False Then ImageTemp.Dispose()
                 TextBox4.Text = Filenames(i)
                 TextBox2.Text = i.ToString
                 TrackBar1.Value = i
@@ -102,7 +106,9 @@ Public Class Form1
             ' photo or the demo cap.
             If i < totalpics And i > 0 Then
                 i = i + 1
+                ImageTemp = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(Filenames(i))
+                If IsNothing(ImageTemp) = False Then ImageTemp.Dispose()
                 TextBox4.Text = Filenames(i)
                 TextBox2.Text = i.ToString
                 TrackBar1.Value = i
@@ -167,8 +173,6 @@ Public Class Form1
                     pfilter = "*.*"
                 End If
 
-                i = 0
-
                 Try
                     ' With AllDirectories, one unreadable subfolder throws for the whole call, so
                     ' no files are listed and the previous photos stay shown.
@@ -185,6 +189,8 @@ Public Class Form1
                     MsgBox("error:" + ex.ToString)
                     Exit Sub
                 End Try
+
+                i = 0
 
                 ' Filenames is 1-based: slot 0 is never written, and i ends as the count of
                 ' accepted files. Example: three matches fill Filenames(1) to Filenames(3) and
@@ -251,7 +257,9 @@ Public Class Form1
 
                     If i > 0 Then
                         i = 1
+                        ImageTemp = PictureBox1.Image
                         PictureBox1.Image = Image.FromFile(Filenames(i))
+                        If IsNothing(ImageTemp) = False Then ImageTemp.Dispose()
 
                         TextBox4.Text = Filenames(i)
                         TextBox2.Text = 1.ToString

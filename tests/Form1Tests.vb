@@ -169,7 +169,10 @@ Public Class Form1Tests
 
         main.Button2.PerformClick()
         Assert.Equal("1", main.TextBox2.Text)
+        Dim replaced As Image = main.PictureBox1.Image
         main.Button3.PerformClick()
+        ' The photo replaced is released, so its handle and file are not held.
+        Assert.Throws(Of ArgumentException)(Function() replaced.Width)
         main.Button3.PerformClick()
         main.Button3.PerformClick()
         Assert.Equal("3", main.TextBox2.Text)
