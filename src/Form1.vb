@@ -376,7 +376,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ActivateLicenseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateLicenseToolStripMenuItem.Click
 
         ' Opens the licence activation form only when none exists or the last one was closed, so
         ' repeated clicks never stack copies.
@@ -394,7 +394,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Dim instanceArray As Process()
         Dim instance As Process
         Dim MsgBoxResult As MsgBoxResult

@@ -207,8 +207,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub ActivateLicense_StoresTheKey_ThatTheNextBrowseChecks()
         Dim main As Form1 = ShownForm()
-        main.ExitToolStripMenuItem.PerformClick()
-        main.ExitToolStripMenuItem.PerformClick()
+        main.ActivateLicenseToolStripMenuItem.PerformClick()
+        main.ActivateLicenseToolStripMenuItem.PerformClick()
         Dim activation As Form3 = Application.OpenForms.OfType(Of Form3)().Single()
 
         activation.TextBox1.Text = "NOT-A-LISTED-KEY"
@@ -235,7 +235,7 @@ Public Class Form1Tests
     Public Sub Exit_ClosesTheMainWindow()
         Dim main As Form1 = ShownForm()
 
-        main.ExitToolStripMenuItem1.PerformClick()
+        main.ExitToolStripMenuItem.PerformClick()
 
         Assert.True(main.IsDisposed)
         ' Application.Exit leaves a quit message for this thread; taking it lets later dialogs run.
