@@ -33,15 +33,12 @@ Public Class Form1
         Dim wclient As New System.Net.WebClient()
         Dim Source As String
         Dim b As Integer
-        Dim hitam As String
         ' Returns "Not Found" unless the phrase occurs. The search ignores case, and a hit returns
         ' the text as cased in the page. Download errors are shown and also leave "Not Found".
         SearchURL = "Not Found"
         Try
             Source = wclient.DownloadString(URL) ' web source
-            hitam = wclient.DownloadString(URL)
-            Dim hitamseb As String
-            hitamseb = file
+            wclient.DownloadString(URL)
             b = Source.ToLower.IndexOf(phrase.ToLower) ' find string in source code
             If b > -1 Then ' if the string found
                 SearchURL = Source.Substring(b, phrase.Length) ' result
@@ -403,10 +400,10 @@ Public Class Form1
         Catch ex As Exception
             ' Only reached if Application.Exit throws; each process named QuickPix is offered for
             ' termination, one prompt per process.
-            instanceArray = Process.GetProcessesByName(("QuickPix"))
+            instanceArray = Process.GetProcessesByName("QuickPix")
             For Each instance In instanceArray
                 MsgBox("Error:" + ex.ToString)
-                MsgBoxResult = MsgBox(("Error T15 QuickPix Encountered An Error When Exiting, Do you wish to Exit " & instance.ProcessName & "?"), vbYesNo, "QuickPix Error")
+                MsgBoxResult = MsgBox("Error T15 QuickPix Encountered An Error When Exiting, Do you wish to Exit " & instance.ProcessName & "?", vbYesNo, "QuickPix Error")
                 If (MsgBoxResult = MsgBoxResult.Yes) Then
                     instance.Kill()
                 End If
