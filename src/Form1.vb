@@ -12,8 +12,8 @@ Public Class Form1
     Dim plocaldir As String
     Dim pfilter As String
     Dim ImageTemp As Image
-    Dim img As String
-    Dim lgt As Integer
+    Dim extension As String
+    Dim pathlength As Integer
     Dim instance As DirectoryInfo
     Dim SearchOption As System.IO.SearchOption
     Dim Searchpattern As String
@@ -194,14 +194,14 @@ Public Class Form1
                 ' leave i = 3.
                 For Each file In files
                     Try
-                        lgt = file.Length
-                        If lgt > 4 Then
-                            img = file.Substring(lgt - 3, 3)
+                        pathlength = file.Length
+                        If pathlength > 4 Then
+                            extension = file.Substring(pathlength - 3, 3)
 
                             ' Only the last three characters are tested, all upper or all lower
                             ' case, so ".jpeg" passes as "peg" and ".tiff" as "iff", while
                             ' "photo.Jpg" is skipped.
-                            If img = "BMP" Or img = "bmp" Or img = "gif" Or img = "GIF" Or img = "jpg" Or img = "JPG" Or img = "peg" Or img = "PEG" Or img = "TIF" Or img = "tif" Or img = "IFF" Or img = "iff" Or img = "PCX" Or img = "pcx" Then
+                            If extension = "BMP" Or extension = "bmp" Or extension = "gif" Or extension = "GIF" Or extension = "jpg" Or extension = "JPG" Or extension = "peg" Or extension = "PEG" Or extension = "TIF" Or extension = "tif" Or extension = "IFF" Or extension = "iff" Or extension = "PCX" Or extension = "pcx" Then
                                 ' Scanning stops adding at maxfiles (90000), well inside the
                                 ' 150001 slots of Filenames, so i never indexes past the array.
                                 If i < maxfiles Then
